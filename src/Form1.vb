@@ -102,6 +102,18 @@ Public Class Form1
     End Sub
 
 #Region " ドラッグアンドドロップ処理 "
+    Private Sub picKoma_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
+        With CType(sender, PictureBox)
+            If e.Button = Windows.Forms.MouseButtons.Left Then
+                IsDragging = True
+                ' e.X and e.Y are relative to the piece, so this is the grabbed point of the piece.
+                DiffPoint = New Point(e.X, e.Y)
+                ' The piece goes back here when it is dropped.
+                orgPoint = .Location
+            End If
+        End With
+    End Sub
+
     Private Sub picKoma_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs)
 
         ' The drop areas are taken from the corner controls, so they follow any change to the
