@@ -243,7 +243,7 @@ Public Class Form1
         Next
         '上の数字
         For xi = 8 To 0 Step -1
-            g.DrawString(StrConv(CStr(xi + 1), VbStrConv.Wide), lblNumber.Font, Brushes.Black, xi * MasuSize + 8 + 15, 8)
+            g.DrawString(StrConv(CStr(9 - xi), VbStrConv.Wide), lblNumber.Font, Brushes.Black, xi * MasuSize + 8 + 15, 8)
         Next
         For yi = 0 To 8
             ' The row numerals sit at x=372, just right of the last grid line at 368.
