@@ -7,14 +7,20 @@ Public Class Form1Tests
         Return Enumerable.Range(0, 81).Select(Function(i) Box("masu" & i)).Concat(Enumerable.Range(0, 16).Select(Function(i) Box("motigoma" & i)))
     End Function
 
-    Private Function TempFile() As String
-        Return Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".txt")
-    End Function
+    ' A piece on the board, one in the hand and both memos.
+    Private Sub SetUpPosition()
+        Drag(Box("koma5"), Centre(Box("masu40")))
+        Drag(Box("koma20"), Centre(Box("motigoma3")))
+        Main.txtOneMemo.Text = "三手詰"
+        Main.txtMemo.Text = "初手" & vbCrLf & "２手目"
+    End Sub
 
-    Private Sub Save(file As String)
+    Private Function Save() As String
+        Dim file = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName() & ".txt")
         Answer(ChooseFile(file))
         Main.btnSave.PerformClick()
-    End Sub
+        Return file
+    End Function
 
     <Fact>
     Public Sub StartShowsBoardHandAndPalette()
@@ -32,12 +38,8 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub SaveWritesTagsThenMemos()
-        Drag(Box("koma5"), Centre(Box("masu40")))
-        Drag(Box("koma20"), Centre(Box("motigoma3")))
-        Main.txtOneMemo.Text = "三手詰"
-        Main.txtMemo.Text = "初手" & vbCrLf & "２手目"
-        Dim file = TempFile()
-        Save(file)
+        SetUpPosition()
+        Dim file = Save()
 
         Dim expected = Enumerable.Repeat("0", 97).ToList()
         expected(40) = "5"
@@ -48,17 +50,13 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub LoadBringsBackWhatSaveWrote()
-        Drag(Box("koma7"), Centre(Box("masu0")))
-        Drag(Box("koma16"), Centre(Box("motigoma15")))
-        Main.txtOneMemo.Text = "五手詰"
-        Main.txtMemo.Text = "一行目" & vbCrLf & "二行目"
-        Dim file = TempFile()
-        Save(file)
+        SetUpPosition()
+        Dim file = Save()
         Dim tags = Squares().Select(Function(p) CInt(p.Tag)).ToList()
 
-        Drag(Box("koma0"), Centre(Box("masu0")))
+        Drag(Box("koma0"), Centre(Box("masu40")))
         Drag(Box("koma2"), Centre(Box("masu1")))
-        Drag(Box("koma3"), Centre(Box("motigoma15")))
+        Drag(Box("koma3"), Centre(Box("motigoma3")))
         Main.txtOneMemo.Text = ""
         Main.txtMemo.Text = "別"
         Answer(ChooseFile(file))
@@ -72,24 +70,21 @@ Public Class Form1Tests
                                       Assert.True(SamePixels(p.Image, Main.ImageList.Images(CInt(p.Tag)), Point.Empty))
                                   End If
                               End Sub)
-        Assert.Equal(7, CInt(Box("masu0").Tag))
-        Assert.Equal("五手詰", Main.txtOneMemo.Text)
+        Assert.Equal(5, CInt(Box("masu40").Tag))
+        Assert.Equal("三手詰", Main.txtOneMemo.Text)
         ' Each memo line comes back with a line break after it.
-        Assert.Equal("一行目" & vbCrLf & "二行目" & vbCrLf, Main.txtMemo.Text)
+        Assert.Equal("初手" & vbCrLf & "２手目" & vbCrLf, Main.txtMemo.Text)
     End Sub
 
     <Fact>
     Public Sub ClearAsksThenEmptiesEverything()
-        Drag(Box("koma9"), Centre(Box("masu80")))
-        Drag(Box("koma30"), Centre(Box("motigoma0")))
-        Main.txtOneMemo.Text = "詰"
-        Main.txtMemo.Text = "メモ"
+        SetUpPosition()
 
         Answer(Sub(dlg) Press(dlg, "No"))
         Main.btnClear.PerformClick()
-        Assert.Equal(9, CInt(Box("masu80").Tag))
-        Assert.NotNull(Box("motigoma0").Image)
-        Assert.Equal("詰", Main.txtOneMemo.Text)
+        Assert.Equal(5, CInt(Box("masu40").Tag))
+        Assert.NotNull(Box("motigoma3").Image)
+        Assert.Equal("三手詰", Main.txtOneMemo.Text)
 
         Answer(Sub(dlg) Press(dlg, "Yes"))
         Main.btnClear.PerformClick()
