@@ -8,6 +8,15 @@ Public Class WallpaperTests
     Private ReadOnly Picture As String = Application.StartupPath & "\詰将棋.bmp"
     Private ReadOnly Record As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), ".desktop-wallpaper")
 
+    Public Sub New()
+        ' What an earlier run left is replaced, so that each test sees only what it makes itself.
+        Using stale As New Bitmap(1, 1)
+            stale.Save(Picture, Imaging.ImageFormat.Bmp)
+        End Using
+        File.WriteAllText(Record, "as it was")
+        Registry.CurrentUser.DeleteSubKeyTree("Control Panel\Desktop", False)
+    End Sub
+
     Private Sub MakeWallpaper(choose As Action(Of frmSet))
         Answer(Sub(dlg)
                    choose(CType(dlg, frmSet))
@@ -77,7 +86,6 @@ Public Class WallpaperTests
 
     <Fact>
     Public Sub ModeButtonsEnableTheirGroupAndCancelMakesNothing()
-        File.WriteAllText(Record, "as it was")
         Answer(Sub(dlg)
                    Dim s = CType(dlg, frmSet)
                    s.optCustom.PerformClick()
