@@ -214,11 +214,15 @@ Public Class Form1
 
         ' Cancelling the settings dialog leaves the current picture and the wallpaper untouched.
         frmSet.ShowDialog()
-        If frmSet.DialogResult <> DialogResult.OK Then Exit Sub
+        If frmSet.DialogResult <> DialogResult.OK Then
+            myPen.Dispose()
+            Exit Sub
+        End If
 
         '画像を作る
         With Me.picImage
             .Size = New Size(525, 392)
+            If Not .Image Is Nothing Then .Image.Dispose()
             .Image = New Bitmap(.Size.Width, .Size.Height)
             g = Graphics.FromImage(.Image)
         End With
@@ -241,6 +245,7 @@ Public Class Form1
             Y = yi * MasuSize + TopYohaku
             g.DrawLine(myPen, 8, Y, 8 + 9 * MasuSize, Y)
         Next
+        myPen.Dispose()
         '上の数字
         For xi = 8 To 0 Step -1
             g.DrawString(StrConv(CStr(9 - xi), VbStrConv.Wide), lblNumber.Font, Brushes.Black, xi * MasuSize + 8 + 15, 8)
@@ -324,8 +329,10 @@ Public Class Form1
 
             Dim brush As Brush
 
+            g.Dispose()
             With Me.picFull
                 .Size = New Size(W, H)
+                If Not .Image Is Nothing Then .Image.Dispose()
                 .Image = New Bitmap(.Size.Width, .Size.Height)
                 g = Graphics.FromImage(.Image)
             End With
@@ -333,6 +340,7 @@ Public Class Form1
 
             'バックグラウンド設定
             g.FillRectangle(brush, picFull.ClientRectangle)
+            brush.Dispose()
 
             '位置設定
             If frmSet.optLU.Checked Then
@@ -361,6 +369,7 @@ Public Class Form1
             '壁紙の設定
             WallpaperChanger.SetWallpaper(Filename, WallpaperLocation.Center)
         End If
+        g.Dispose()
 
         MsgBox("作成しました", MsgBoxStyle.Information, "詰将棋")
     End Sub
@@ -413,7 +422,7 @@ Public Class Form1
                 ' The memo is cleared first because lines from 98 on are appended to it.
                 Me.txtMemo.Text = ""
                 Filename = .FileName
-                Dim rs As New System.IO.StreamReader(Filename, System.Text.Encoding.Default)
+                Using rs As New System.IO.StreamReader(Filename, System.Text.Encoding.Default)
                 While rs.EndOfStream <> True
                     Buf = rs.ReadLine
                     ' The line number alone decides the section, so a file with lines added or
@@ -450,7 +459,7 @@ Public Class Form1
                     End Select
                     c = c + 1
                 End While
-                rs.Close()
+                End Using
             End If
         End With
 

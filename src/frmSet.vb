@@ -42,9 +42,9 @@ Public Class frmSet
 
     Private Sub lblBackColor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblBackColor.Click
 
-        ColorDialog.ShowDialog()
-
-        lblBackColor.BackColor = ColorDialog.Color
+        If ColorDialog.ShowDialog() = Windows.Forms.DialogResult.OK Then
+            lblBackColor.BackColor = ColorDialog.Color
+        End If
 
     End Sub
 End Class
