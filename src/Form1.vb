@@ -307,7 +307,7 @@ Public Class Form1
                 ' run.
                 WallpaperChanger.SetWallpaper(Filename, WallpaperLocation.Center)
             Else
-                WallpaperChanger.SetWallpaper(Filename, WallpaperLocation.Fill)
+                WallpaperChanger.SetWallpaper(Filename, WallpaperLocation.Tile)
             End If
 
         Else

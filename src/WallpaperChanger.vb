@@ -15,7 +15,7 @@ Public Class WallpaperChanger
         ' WallpaperStyle 0 centres or tiles (TileWallpaper 1 tiles), 2 stretches.
         Dim key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Control Panel\Desktop")
         key.SetValue("WallpaperStyle", If(Location = WallpaperLocation.Stretch, "2", "0"))
-        key.SetValue("TileWallpaper", If(Location = WallpaperLocation.Fill, "1", "0"))
+        key.SetValue("TileWallpaper", If(Location = WallpaperLocation.Tile, "1", "0"))
         key.Close()
 
         SystemParametersInfo(SPI_SETDESKWALLPAPER, 0, Filename, SPIF_UPDATEINIFILE Or SPIF_SENDWININICHANGE)

@@ -1,8 +1,8 @@
 ''' <summary>
-''' Default numbering gives Center 0, Fill 1, Stretch 2; reordering changes them.
+''' Default numbering gives Center 0, Tile 1, Stretch 2; reordering changes them.
 ''' </summary>
 Public Enum WallpaperLocation
     Center
-    Fill
+    Tile
     Stretch
 End Enum
