@@ -235,20 +235,19 @@ Public Class Form1
 
         '縦棒
         For xi = 0 To 9
-            ' Ten lines bound nine squares. The 8 matches LeftYohaku, so the last line is at 8 +
-            ' 9*40 = 368.
-            X = xi * MasuSize + 8
+            ' Ten lines bound nine squares, so the last line is at LeftYohaku + 9*40 = 368.
+            X = xi * MasuSize + LeftYohaku
             g.DrawLine(myPen, X, TopYohaku, X, TopYohaku + 9 * MasuSize)
         Next
         '横棒
         For yi = 0 To 9
             Y = yi * MasuSize + TopYohaku
-            g.DrawLine(myPen, 8, Y, 8 + 9 * MasuSize, Y)
+            g.DrawLine(myPen, LeftYohaku, Y, LeftYohaku + 9 * MasuSize, Y)
         Next
         myPen.Dispose()
         '上の数字
         For xi = 8 To 0 Step -1
-            g.DrawString(StrConv(CStr(9 - xi), VbStrConv.Wide), lblNumber.Font, Brushes.Black, xi * MasuSize + 8 + 15, 8)
+            g.DrawString(StrConv(CStr(9 - xi), VbStrConv.Wide), lblNumber.Font, Brushes.Black, xi * MasuSize + LeftYohaku + 15, 8)
         Next
         For yi = 0 To 8
             ' The row numerals sit at x=372, just right of the last grid line at 368.
@@ -269,9 +268,9 @@ Public Class Form1
                     If frmSet.optKomaNormal.Checked Then
                         ' Normal pieces are drawn at native size, offset 7 px into the square.
                         ' Otherwise they are stretched to fill the 40 px square.
-                        g.DrawImage(pic.Image, xC * MasuSize + 8 + 7, yC * MasuSize + TopYohaku + 7)
+                        g.DrawImage(pic.Image, xC * MasuSize + LeftYohaku + 7, yC * MasuSize + TopYohaku + 7)
                     Else
-                        g.DrawImage(pic.Image, xC * MasuSize + 8, yC * MasuSize + TopYohaku, MasuSize, MasuSize)
+                        g.DrawImage(pic.Image, xC * MasuSize + LeftYohaku, yC * MasuSize + TopYohaku, MasuSize, MasuSize)
                     End If
                 End If
                 c += 1
