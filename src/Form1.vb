@@ -74,16 +74,16 @@ Public Class Form1
                         .Left = MasuSize + ((i - 1) Mod 10) * 30
                         .Top = 410
                     Case Is < 14
-                        .Left = MasuSize + ((i) Mod 10) * 30
+                        .Left = MasuSize + (i Mod 10) * 30
                         .Top = 440
                     Case Is < 16
                         .Left = MasuSize + ((i + 1) Mod 10) * 30
                         .Top = 440
                     Case Is < 25
-                        .Left = MasuSize + ((i) Mod 16) * 30
+                        .Left = MasuSize + (i Mod 16) * 30
                         .Top = 470
                     Case Is < 29
-                        .Left = MasuSize + ((i) Mod 25) * 30
+                        .Left = MasuSize + (i Mod 25) * 30
                         .Top = 500
                     Case Else
                         .Left = MasuSize + ((i + 1) Mod 25) * 30
