@@ -205,19 +205,16 @@ Public Class Form1
         Dim X As Integer
         Dim Y As Integer
 
-        ' 黒色の定義 (幅2.0ピクセル)
-        Dim myPen As Pen = New Pen(Color.Black, 2)
-
         ' 将棋版を作る
         c = 0
         Dim NUM As String = "一二三四五六七八九"
 
         ' Cancelling the settings dialog leaves the current picture and the wallpaper untouched.
         frmSet.ShowDialog()
-        If frmSet.DialogResult <> DialogResult.OK Then
-            myPen.Dispose()
-            Exit Sub
-        End If
+        If frmSet.DialogResult <> DialogResult.OK Then Exit Sub
+
+        ' 黒色の定義 (幅2.0ピクセル)
+        Dim myPen As Pen = New Pen(Color.Black, 2)
 
         '画像を作る
         With Me.picImage
